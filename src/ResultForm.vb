@@ -1,0 +1,55 @@
+Public Class ResultForm
+
+    Private Sub ResultForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The task 1 branches assign rather than append, replacing the designer placeholder. Any
+        ' flag other than 1 counts as wrong, so a flag never set shows as incorrect.
+        If MainForm.Task1Solved = 1 Then
+            SummaryLabel.Text = "ЗАДАЧА №1 - ПРАВИЛЬНО!!!" & Chr(&HD) & Chr(&HA)
+        Else
+            SummaryLabel.Text = "ЗАДАЧА №1 - НЕПРАВИЛЬНО!!! Ваш ответ: " & MainForm.AnswerBox.Text & " ПРАВИЛЬНО: " & MainForm.Answer & Chr(&HD) & Chr(&HA)
+            ' Solution buttons start hidden, so only wrong tasks offer a worked solution.
+            Solution1Button.Visible = True
+        End If
+        If MainForm.Task2Solved = 1 Then
+            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №2 - ПРАВИЛЬНО!!!" & Chr(&HD) & Chr(&HA)
+        Else
+            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №2 - НЕПРАВИЛЬНО!!! Ваш ответ: " & z2.t.Text & " ПРАВИЛЬНО: " & z2.c & Chr(&HD) & Chr(&HA)
+            Solution2Button.Visible = True
+        End If
+        If MainForm.Task3Solved = 1 Then
+            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №3 - ПРАВИЛЬНО!!!" & Chr(&HD) & Chr(&HA)
+        Else
+            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №3 - НЕПРАВИЛЬНО!!! Ваш ответ: " & z3.t.Text & " ПРАВИЛЬНО: " & z3.y & Chr(&HD) & Chr(&HA)
+            Solution3Button.Visible = True
+        End If
+        If MainForm.Task4Solved = 1 Then
+            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №4 - ПРАВИЛЬНО!!!" & Chr(&HD) & Chr(&HA)
+        Else
+            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №4 - НЕПРАВИЛЬНО!!! Ваш ответ: " & z4.t.Text & " ПРАВИЛЬНО: " & z4.sum & Chr(&HD) & Chr(&HA)
+            Solution4Button.Visible = True
+        End If
+        ' SummaryLabel auto-sizes to its text, so the form is widened to fit it plus a margin.
+        Me.Width = SummaryLabel.Width + 50
+    End Sub
+
+    Private Sub Solution1Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Solution1Button.Click
+        resh1.Show()
+    End Sub
+
+    Private Sub Solution2Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Solution2Button.Click
+        resh2.Show()
+    End Sub
+
+    Private Sub Solution3Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Solution3Button.Click
+        resh3.Show()
+    End Sub
+
+    Private Sub Solution4Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Solution4Button.Click
+        resh4.Show()
+    End Sub
+
+    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
+        ' Ends the whole application, which also closes the hidden task forms.
+        Application.Exit()
+    End Sub
+End Class
