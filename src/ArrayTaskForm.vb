@@ -102,11 +102,11 @@ Public Class ArrayTaskForm
         If AnswerBox.Text <> "" Then
             ' AndAlso keeps non-numeric text from reaching the comparison with the integer sum.
             If IsNumeric(AnswerBox.Text) AndAlso AnswerBox.Text = sum Then
-                main.k4 = 1
+                MainForm.Task4Solved = 1
             Else
-                main.k4 = 0
+                MainForm.Task4Solved = 0
             End If
-            res.Show()
+            ResultForm.Show()
             Me.Hide()
         End If
     End Sub

@@ -66,7 +66,7 @@ Public Class MainForm
             Else
                 Task1Solved = 0
             End If
-            z2.Show()
+            SortingTaskForm.Show()
             ' Hidden, not closed, because the result form later reads AnswerBox and Answer from
             ' this instance.
             Me.Hide()

@@ -56,8 +56,8 @@ Public Class MatrixForm
         If AnswerBox.Text <> "" Then
             ' IsNumeric is checked first so that comparing the text with the integer count cannot
             ' fail on conversion.
-            If IsNumeric(AnswerBox.Text) AndAlso AnswerBox.Text = _matchCount Then main.k3 = 1 Else main.k3 = 0
-            z4.Show()
+            If IsNumeric(AnswerBox.Text) AndAlso AnswerBox.Text = _matchCount Then MainForm.Task3Solved = 1 Else MainForm.Task3Solved = 0
+            ArrayTaskForm.Show()
             Me.Hide()
         End If
     End Sub

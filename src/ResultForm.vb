@@ -13,19 +13,19 @@ Public Class ResultForm
         If MainForm.Task2Solved = 1 Then
             SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №2 - ПРАВИЛЬНО!!!" & Chr(&HD) & Chr(&HA)
         Else
-            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №2 - НЕПРАВИЛЬНО!!! Ваш ответ: " & z2.t.Text & " ПРАВИЛЬНО: " & z2.c & Chr(&HD) & Chr(&HA)
+            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №2 - НЕПРАВИЛЬНО!!! Ваш ответ: " & SortingTaskForm.AnswerBox.Text & " ПРАВИЛЬНО: " & SortingTaskForm.SwapCount & Chr(&HD) & Chr(&HA)
             Solution2Button.Visible = True
         End If
         If MainForm.Task3Solved = 1 Then
             SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №3 - ПРАВИЛЬНО!!!" & Chr(&HD) & Chr(&HA)
         Else
-            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №3 - НЕПРАВИЛЬНО!!! Ваш ответ: " & z3.t.Text & " ПРАВИЛЬНО: " & z3.y & Chr(&HD) & Chr(&HA)
+            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №3 - НЕПРАВИЛЬНО!!! Ваш ответ: " & MatrixForm.AnswerBox.Text & " ПРАВИЛЬНО: " & MatrixForm._matchCount & Chr(&HD) & Chr(&HA)
             Solution3Button.Visible = True
         End If
         If MainForm.Task4Solved = 1 Then
             SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №4 - ПРАВИЛЬНО!!!" & Chr(&HD) & Chr(&HA)
         Else
-            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №4 - НЕПРАВИЛЬНО!!! Ваш ответ: " & z4.t.Text & " ПРАВИЛЬНО: " & z4.sum & Chr(&HD) & Chr(&HA)
+            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №4 - НЕПРАВИЛЬНО!!! Ваш ответ: " & ArrayTaskForm.AnswerBox.Text & " ПРАВИЛЬНО: " & ArrayTaskForm.sum & Chr(&HD) & Chr(&HA)
             Solution4Button.Visible = True
         End If
         ' SummaryLabel auto-sizes to its text, so the form is widened to fit it plus a margin.

@@ -74,12 +74,12 @@ Public Class SortingTaskForm
             ' AndAlso keeps text such as "-" away from the numeric comparison, which would
             ' otherwise fail to convert.
             If IsNumeric(AnswerBox.Text) AndAlso AnswerBox.Text = SwapCount Then
-                main.k2 = 1
+                MainForm.Task2Solved = 1
             Else
-                main.k2 = 0
+                MainForm.Task2Solved = 0
             End If
             ' Any non-empty answer moves on, right or wrong, so the task cannot be retried.
-            z3.Show()
+            MatrixForm.Show()
             Hide()
         End If
     End Sub

@@ -1,11 +1,11 @@
 Public Class resh2
     Dim s, s1 As String
     Private Sub resh2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        HeaderLabel.Text = z2.aa.Text
+        HeaderLabel.Text = SortingTaskForm.ResultLabel.Text
         Me.ResultLabel.Location = New Point(12, HeaderLabel.Height + 20)
         ' The wording follows the order of the first two elements: b(1) < b(2) gives "больше",
         ' otherwise, including equal values, "меньше".
-        If z2.b(1) < z2.b(2) Then
+        If SortingTaskForm.Values(1) < SortingTaskForm.Values(2) Then
             s = " больше "
             s1 = " больший "
         Else
@@ -16,8 +16,8 @@ Public Class resh2
         ResultLabel.Text &= "Переменная C считает, сколько предыдущих элементов" & s & "следующего." & vbNewLine
         ResultLabel.Text &= "Меняются местами, пока не найдётся следующий" & s1 & "элемент." & vbNewLine
         ResultLabel.Text &= "Массив А после выполнения фрагмента принимает вид:" & vbNewLine
-        ResultLabel.Text &= z2.s2 & vbNewLine
-        ResultLabel.Text &= "Ответ: С=" & z2.c
+        ResultLabel.Text &= SortingTaskForm.SortedValuesText & vbNewLine
+        ResultLabel.Text &= "Ответ: С=" & SortingTaskForm.SwapCount
         ' Sized after the text is complete so the window fits the auto-sized label.
         Me.Height = HeaderLabel.Height + ResultLabel.Height + 70
         Me.Width = ResultLabel.Width + 50

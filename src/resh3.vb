@@ -6,19 +6,19 @@ Public Class resh3
 
     Private Sub resh3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         OutputLabel.Text = ""
-        HeaderLabel.Text = z3.aa.Text
+        HeaderLabel.Text = MatrixForm.TaskLabel.Text
         OutputLabel.Text = "Новая матрица получает вид:" & vbNewLine
-        ' Rows ii and columns i both run 1 to 10, and each cell equal to z3.x is counted.
+        ' Rows ii and columns i both run 1 to 10, and each cell equal to MatrixForm._targetValue is counted.
         For ii As Integer = 1 To 10
             For i As Integer = 1 To 10
-                OutputLabel.Text &= z3.b(ii, i) & " "
-                If z3.b(ii, i) = z3.x Then
+                OutputLabel.Text &= MatrixForm.WorkingMatrix(ii, i) & " "
+                If MatrixForm.WorkingMatrix(ii, i) = MatrixForm._targetValue Then
                     o += 1
                 End If
             Next
             OutputLabel.Text &= vbNewLine
         Next
-        OutputLabel.Text &= "В данном интервале эелементов, равных " & z3.x & " всего " & o & vbNewLine
+        OutputLabel.Text &= "В данном интервале эелементов, равных " & MatrixForm._targetValue & " всего " & o & vbNewLine
         OutputLabel.Text &= "Поэтому ответ: " & o
         Me.Width = HeaderLabel.Width + 40
         OutputLabel.Location = New Point(12, HeaderLabel.Height + 20)

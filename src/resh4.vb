@@ -5,7 +5,7 @@ Public Class resh4
     ''' form loads.
     ''' </summary>
     Private Sub resh4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        TitleLabel.Text = z4.aa.Text
+        TitleLabel.Text = ArrayTaskForm.TaskLabel.Text
         SolutionLabel.Text = ""
         Width = TitleLabel.Width + 50
 
@@ -13,43 +13,43 @@ Public Class resh4
         ' above is set.
         SolutionLabel.Location = New Point(12, TitleLabel.Height + 20)
         SolutionLabel.Text = "Решение:" + vbCrLf
-        ' Exactly one of the four blocks runs: parity splits z4.d, and 15 is odd, so an even z4.d
+        ' Exactly one of the four blocks runs: parity splits ArrayTaskForm._dimension, and 15 is odd, so an even ArrayTaskForm._dimension
         ' is never equal to it.
-        If z4.d Mod 2 <> 0 And z4.d <= 15 Then
-            SolutionLabel.Text &= "Всего элементов = " & z4.d * z4.d & vbCrLf
-            SolutionLabel.Text &= "Элементы главной диагонали = " & z4.c & " Их всего = " & z4.d & vbCrLf
-            SolutionLabel.Text &= "Остальные элементы = " & -z4.c & " Их всего = " & z4.d * z4.d - z4.d & vbCrLf
-            ' For z4.d = 3 and z4.c = 2: (9 - 3) * (-2) + 3 * 2 = -6.
-            Dim s = (z4.d * z4.d - z4.d) * (-z4.c) + z4.d * z4.c
-            SolutionLabel.Text &= z4.d * z4.d - z4.d & "*" & -z4.c & " + " & z4.d & "*" & z4.c & " = " & s & vbCrLf
+        If ArrayTaskForm._dimension Mod 2 <> 0 And ArrayTaskForm._dimension <= 15 Then
+            SolutionLabel.Text &= "Всего элементов = " & ArrayTaskForm._dimension * ArrayTaskForm._dimension & vbCrLf
+            SolutionLabel.Text &= "Элементы главной диагонали = " & ArrayTaskForm._cellValue & " Их всего = " & ArrayTaskForm._dimension & vbCrLf
+            SolutionLabel.Text &= "Остальные элементы = " & -ArrayTaskForm._cellValue & " Их всего = " & ArrayTaskForm._dimension * ArrayTaskForm._dimension - ArrayTaskForm._dimension & vbCrLf
+            ' For ArrayTaskForm._dimension = 3 and ArrayTaskForm._cellValue = 2: (9 - 3) * (-2) + 3 * 2 = -6.
+            Dim s = (ArrayTaskForm._dimension * ArrayTaskForm._dimension - ArrayTaskForm._dimension) * (-ArrayTaskForm._cellValue) + ArrayTaskForm._dimension * ArrayTaskForm._cellValue
+            SolutionLabel.Text &= ArrayTaskForm._dimension * ArrayTaskForm._dimension - ArrayTaskForm._dimension & "*" & -ArrayTaskForm._cellValue & " + " & ArrayTaskForm._dimension & "*" & ArrayTaskForm._cellValue & " = " & s & vbCrLf
         End If
-        If z4.d Mod 2 <> 0 And z4.d > 15 Then
-            SolutionLabel.Text &= "Всего элементов = " & z4.d * z4.d & vbCrLf
-            SolutionLabel.Text &= "Элементы главной диагонали = " & -z4.c & " Их всего = " & z4.d & vbCrLf
-            SolutionLabel.Text &= "Остальные элементы = " & z4.c & " Их всего = " & z4.d * z4.d - z4.d & vbCrLf
+        If ArrayTaskForm._dimension Mod 2 <> 0 And ArrayTaskForm._dimension > 15 Then
+            SolutionLabel.Text &= "Всего элементов = " & ArrayTaskForm._dimension * ArrayTaskForm._dimension & vbCrLf
+            SolutionLabel.Text &= "Элементы главной диагонали = " & -ArrayTaskForm._cellValue & " Их всего = " & ArrayTaskForm._dimension & vbCrLf
+            SolutionLabel.Text &= "Остальные элементы = " & ArrayTaskForm._cellValue & " Их всего = " & ArrayTaskForm._dimension * ArrayTaskForm._dimension - ArrayTaskForm._dimension & vbCrLf
             ' Signs are swapped from the block above, so for the same numbers this gives the
             ' opposite result.
-            Dim s = (z4.d * z4.d - z4.d) * z4.c + z4.d * (-z4.c)
-            SolutionLabel.Text &= z4.d * z4.d - z4.d & "*" & z4.c & " + " & z4.d & "*" & -z4.c & " = " & s & vbCrLf
+            Dim s = (ArrayTaskForm._dimension * ArrayTaskForm._dimension - ArrayTaskForm._dimension) * ArrayTaskForm._cellValue + ArrayTaskForm._dimension * (-ArrayTaskForm._cellValue)
+            SolutionLabel.Text &= ArrayTaskForm._dimension * ArrayTaskForm._dimension - ArrayTaskForm._dimension & "*" & ArrayTaskForm._cellValue & " + " & ArrayTaskForm._dimension & "*" & -ArrayTaskForm._cellValue & " = " & s & vbCrLf
         End If
-        If z4.d Mod 2 = 0 And z4.d < 15 Then
-            SolutionLabel.Text &= "Всего элементов = " & z4.d * z4.d & vbCrLf
-            SolutionLabel.Text &= "Элементы главной диагонали = " & z4.c & " Их всего = " & z4.d & vbCrLf
-            SolutionLabel.Text += "Элементы ниже главной = " + z4.c.ToString + vbCrLf
-            SolutionLabel.Text += "Элементы выше главной = " + (-z4.c).ToString + vbCrLf
+        If ArrayTaskForm._dimension Mod 2 = 0 And ArrayTaskForm._dimension < 15 Then
+            SolutionLabel.Text &= "Всего элементов = " & ArrayTaskForm._dimension * ArrayTaskForm._dimension & vbCrLf
+            SolutionLabel.Text &= "Элементы главной диагонали = " & ArrayTaskForm._cellValue & " Их всего = " & ArrayTaskForm._dimension & vbCrLf
+            SolutionLabel.Text += "Элементы ниже главной = " + ArrayTaskForm._cellValue.ToString + vbCrLf
+            SolutionLabel.Text += "Элементы выше главной = " + (-ArrayTaskForm._cellValue).ToString + vbCrLf
             SolutionLabel.Text += "Сумма элементов выше и ниже главной = 0" + vbCrLf
-            SolutionLabel.Text += "Поэтому сумма элементов главной диагонали = " + z4.sum.ToString + vbCrLf
+            SolutionLabel.Text += "Поэтому сумма элементов главной диагонали = " + ArrayTaskForm.sum.ToString + vbCrLf
         End If
-        If z4.d Mod 2 = 0 And z4.d > 15 Then
-            SolutionLabel.Text &= "Всего элементов = " & z4.d * z4.d & vbCrLf
-            SolutionLabel.Text &= "Элементы главной диагонали = " & z4.c & " Их всего = " & z4.d & vbCrLf
-            SolutionLabel.Text += "Элементы ниже главной = " + (-z4.c).ToString + vbCrLf
-            SolutionLabel.Text += "Элементы выше главной = " + z4.c.ToString + vbCrLf
+        If ArrayTaskForm._dimension Mod 2 = 0 And ArrayTaskForm._dimension > 15 Then
+            SolutionLabel.Text &= "Всего элементов = " & ArrayTaskForm._dimension * ArrayTaskForm._dimension & vbCrLf
+            SolutionLabel.Text &= "Элементы главной диагонали = " & ArrayTaskForm._cellValue & " Их всего = " & ArrayTaskForm._dimension & vbCrLf
+            SolutionLabel.Text += "Элементы ниже главной = " + (-ArrayTaskForm._cellValue).ToString + vbCrLf
+            SolutionLabel.Text += "Элементы выше главной = " + ArrayTaskForm._cellValue.ToString + vbCrLf
             SolutionLabel.Text += "Сумма элементов выше и ниже главной = 0" + vbCrLf
-            SolutionLabel.Text += "Поэтому сумма элементов главной диагонали = " + z4.sum.ToString + vbCrLf
+            SolutionLabel.Text += "Поэтому сумма элементов главной диагонали = " + ArrayTaskForm.sum.ToString + vbCrLf
         End If
 
-        SolutionLabel.Text += "Сумма элементов матрицы = " + z4.sum.ToString
+        SolutionLabel.Text += "Сумма элементов матрицы = " + ArrayTaskForm.sum.ToString
 
         ' Sized last, because the self-sizing solution label reaches its final height only after
         ' all its text is added.
