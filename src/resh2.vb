@@ -3,9 +3,9 @@ Public Class resh2
     Private Sub resh2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         HeaderLabel.Text = SortingTaskForm.ResultLabel.Text
         Me.ResultLabel.Location = New Point(12, HeaderLabel.Height + 20)
-        ' The wording follows the order of the first two elements: b(1) < b(2) gives "больше",
-        ' otherwise, including equal values, "меньше".
-        If SortingTaskForm.Values(1) < SortingTaskForm.Values(2) Then
+        ' The wording follows the condition that SortingTaskForm_Load prints: Values(1) <= Values(2),
+        ' equal values included, gives "больше", otherwise "меньше".
+        If SortingTaskForm.Values(1) <= SortingTaskForm.Values(2) Then
             s = " больше "
             s1 = " больший "
         Else
