@@ -28,8 +28,9 @@ Public Class ResultForm
             SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №4 - НЕПРАВИЛЬНО!!! Ваш ответ: " & ArrayTaskForm.AnswerBox.Text & " ПРАВИЛЬНО: " & ArrayTaskForm.sum & Chr(&HD) & Chr(&HA)
             Solution4Button.Visible = True
         End If
-        ' SummaryLabel auto-sizes to its text, so the form is widened to fit it plus a margin.
-        Me.Width = SummaryLabel.Width + 50
+        ' SummaryLabel auto-sizes to its text, so the form is sized to fit it, or the exit picture
+        ' where that reaches further (as when every answer is right), plus a margin.
+        Me.Width = Math.Max(SummaryLabel.Width, PictureBox1.Right) + 50
     End Sub
 
     Private Sub Solution1Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Solution1Button.Click

@@ -71,6 +71,7 @@ Public Class FormsTests
     <Theory>
     <InlineData(True, False, True, False)>
     <InlineData(False, True, False, True)>
+    <InlineData(True, True, True, True)>
     Public Sub ResultsListEachTaskAndOfferSolutionsForWrongOnes(r1 As Boolean, r2 As Boolean, r3 As Boolean, r4 As Boolean)
         Dim right = {r1, r2, r3, r4}
         Dim result = WalkToResults(right)
@@ -90,6 +91,8 @@ Public Class FormsTests
             End If
             Assert.Equal(Not right(i), buttons(i).Visible)
         Next
+        ' The exit picture stays inside the window, however short the lines are.
+        Assert.InRange(result.PictureBox1.Right, 0, result.ClientSize.Width)
     End Sub
 
     <Fact>
