@@ -67,5 +67,9 @@ Public Class MatrixForm
         If Not IsNumeric(e.KeyChar) AndAlso Asc(e.KeyChar) <> 8 AndAlso _
             Asc(e.KeyChar) <> 45 Then e.Handled = True
     End Sub
+    'Закрытие окна вручную завершает программу: MainForm лишь скрыта
+    Private Sub MatrixForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If e.CloseReason = CloseReason.UserClosing Then Application.Exit()
+    End Sub
 
 End Class

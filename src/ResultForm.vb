@@ -53,4 +53,9 @@ Public Class ResultForm
         ' Ends the whole application, which also closes the hidden task forms.
         Application.Exit()
     End Sub
+
+    Private Sub ResultForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        ' MainForm is only hidden, so closing this window by hand ends the program as the picture does.
+        If e.CloseReason = CloseReason.UserClosing Then Application.Exit()
+    End Sub
 End Class

@@ -91,4 +91,9 @@ Public Class SortingTaskForm
             e.Handled = True
         End If
     End Sub
+
+    Private Sub SortingTaskForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        ' MainForm is only hidden, so closing this window by hand ends the program.
+        If e.CloseReason = CloseReason.UserClosing Then Application.Exit()
+    End Sub
 End Class

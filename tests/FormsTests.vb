@@ -136,6 +136,23 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub ClosingTaskOrResultWindowEndsProgram()
+        For Each closed In {"SortingTaskForm", "MatrixForm", "ArrayTaskForm", "ResultForm"}
+            Dim main = Forms.MainForm
+            main.Show()
+            Dim form As Form = main
+            While form.Name <> closed
+                Submit(form, "1")
+                form = Application.OpenForms.Cast(Of Form).Single(Function(f) f.Visible)
+            End While
+            ' Close() is a user's close, as the window's close box is; MainForm is only hidden.
+            form.Close()
+            Assert.Equal(0, Application.OpenForms.Count)
+            Assert.True(main.IsDisposed)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub EmptyAnswerIsIgnored()
         Dim main = Forms.MainForm
         main.Task1Solved = 7
