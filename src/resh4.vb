@@ -1,8 +1,8 @@
 Public Class resh4
 
     ''' <summary>
-    ''' Reads the title and numbers from z4, so z4 must already hold its current task before this
-    ''' form loads.
+    ''' Reads the title and numbers from ArrayTaskForm, so that form must already hold its current
+    ''' task before this form loads.
     ''' </summary>
     Private Sub resh4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         TitleLabel.Text = ArrayTaskForm.TaskLabel.Text
