@@ -8,7 +8,7 @@ Public Class MainForm
     Public Multiplier, FirstIndex, SecondIndex, ThirdIndex, ExtraIndex, Answer, Task3Answer, Spare, Task1Solved, Task2Solved, Task3Solved, Task4Solved As Int32
     Public Description, NumbersList, Notes, MoreNotes, Separator, Formula As String
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ResultLabel.Text = ""
         Description = "Задан целочисленный массив с нумерацией элементов A[1,20]:" & Chr(&HD) & Chr(&HA)
         For i As Int32 = 1 To 76
