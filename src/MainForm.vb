@@ -10,11 +10,11 @@ Public Class MainForm
 
     Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ResultLabel.Text = ""
-        Description = "Задан целочисленный массив с нумерацией элементов A[1,20]:" & Chr(&HD) & Chr(&HA)
+        Description = "Задан целочисленный массив с нумерацией элементов A[1,20]:" & vbCrLf
         For i As Int32 = 1 To 76
             Separator = Separator & "="
         Next
-        Description = Description & Separator & Chr(&HD) & Chr(&HA)
+        Description = Description & Separator & vbCrLf
         Multiplier = Rand.Next(6, 10)
         ' The three index ranges (3-9, 11-14, 16-20) never overlap, so the formula always names
         ' three different elements.
@@ -30,18 +30,18 @@ Public Class MainForm
             End If
             NumbersList = NumbersList & Numbers(i) & "| "
         Next
-        Description = Description & NumbersList & Chr(&HD) & Chr(&HA)
-        Description = Description & Separator & Chr(&HD) & Chr(&HA)
+        Description = Description & NumbersList & vbCrLf
+        Description = Description & Separator & vbCrLf
         ResultLabel.Text = ResultLabel.Text & Description
         For i As Int32 = 1 To 20
             ' * binds tighter than Mod, so this matches the displayed rule; e.g. 7 * 23 = 161, so
             ' B = 1.
             ScaledNumbers(i) = Multiplier * Numbers(i) Mod 10
         Next
-        ResultLabel.Text = ResultLabel.Text & "Массив B задаётся по следующему правилу:" & Chr(&HD) & Chr(&HA)
-        ResultLabel.Text = ResultLabel.Text & "For i := 1 To 20 do" & Chr(&HD) & Chr(&HA)
-        ResultLabel.Text = ResultLabel.Text & "B[i] := (" & Multiplier & " * A[i]) Mod 10;" & Chr(&HD) & Chr(&HA) & Chr(&HD) & Chr(&HA)
-        ResultLabel.Text = ResultLabel.Text & "Чему будет равно значение переменной X в результате выполнения действия???" & Chr(&HD) & Chr(&HA)
+        ResultLabel.Text = ResultLabel.Text & "Массив B задаётся по следующему правилу:" & vbCrLf
+        ResultLabel.Text = ResultLabel.Text & "For i := 1 To 20 do" & vbCrLf
+        ResultLabel.Text = ResultLabel.Text & "B[i] := (" & Multiplier & " * A[i]) Mod 10;" & vbCrLf & vbCrLf
+        ResultLabel.Text = ResultLabel.Text & "Чему будет равно значение переменной X в результате выполнения действия???" & vbCrLf
         ' An even first and second index take this branch even when the third index is odd.
         If FirstIndex Mod 2 = 0 And SecondIndex Mod 2 = 0 Then
             Answer = ScaledNumbers(FirstIndex) * ScaledNumbers(SecondIndex) - ScaledNumbers(ThirdIndex)
@@ -53,7 +53,7 @@ Public Class MainForm
             Answer = ScaledNumbers(FirstIndex) * ScaledNumbers(SecondIndex) - ScaledNumbers(FirstIndex) * ScaledNumbers(ThirdIndex)
             Formula = "X := B[" & FirstIndex & "] * B[" & SecondIndex & "] - B[" & FirstIndex & "] * B[" & ThirdIndex & "];"
         End If
-        ResultLabel.Text = ResultLabel.Text & Formula & Chr(&HD) & Chr(&HA)
+        ResultLabel.Text = ResultLabel.Text & Formula & vbCrLf
         Me.Width = ResultLabel.Width + 50
     End Sub
 

@@ -4,28 +4,28 @@ Public Class ResultForm
         ' The task 1 branches assign rather than append, replacing the designer placeholder. Any
         ' flag other than 1 counts as wrong, so a flag never set shows as incorrect.
         If MainForm.Task1Solved = 1 Then
-            SummaryLabel.Text = "ЗАДАЧА №1 - ПРАВИЛЬНО!!!" & Chr(&HD) & Chr(&HA)
+            SummaryLabel.Text = "ЗАДАЧА №1 - ПРАВИЛЬНО!!!" & vbCrLf
         Else
-            SummaryLabel.Text = "ЗАДАЧА №1 - НЕПРАВИЛЬНО!!! Ваш ответ: " & MainForm.AnswerBox.Text & " ПРАВИЛЬНО: " & MainForm.Answer & Chr(&HD) & Chr(&HA)
+            SummaryLabel.Text = "ЗАДАЧА №1 - НЕПРАВИЛЬНО!!! Ваш ответ: " & MainForm.AnswerBox.Text & " ПРАВИЛЬНО: " & MainForm.Answer & vbCrLf
             ' Solution buttons start hidden, so only wrong tasks offer a worked solution.
             Solution1Button.Visible = True
         End If
         If MainForm.Task2Solved = 1 Then
-            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №2 - ПРАВИЛЬНО!!!" & Chr(&HD) & Chr(&HA)
+            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №2 - ПРАВИЛЬНО!!!" & vbCrLf
         Else
-            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №2 - НЕПРАВИЛЬНО!!! Ваш ответ: " & SortingTaskForm.AnswerBox.Text & " ПРАВИЛЬНО: " & SortingTaskForm.SwapCount & Chr(&HD) & Chr(&HA)
+            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №2 - НЕПРАВИЛЬНО!!! Ваш ответ: " & SortingTaskForm.AnswerBox.Text & " ПРАВИЛЬНО: " & SortingTaskForm.SwapCount & vbCrLf
             Solution2Button.Visible = True
         End If
         If MainForm.Task3Solved = 1 Then
-            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №3 - ПРАВИЛЬНО!!!" & Chr(&HD) & Chr(&HA)
+            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №3 - ПРАВИЛЬНО!!!" & vbCrLf
         Else
-            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №3 - НЕПРАВИЛЬНО!!! Ваш ответ: " & MatrixForm.AnswerBox.Text & " ПРАВИЛЬНО: " & MatrixForm._matchCount & Chr(&HD) & Chr(&HA)
+            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №3 - НЕПРАВИЛЬНО!!! Ваш ответ: " & MatrixForm.AnswerBox.Text & " ПРАВИЛЬНО: " & MatrixForm._matchCount & vbCrLf
             Solution3Button.Visible = True
         End If
         If MainForm.Task4Solved = 1 Then
-            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №4 - ПРАВИЛЬНО!!!" & Chr(&HD) & Chr(&HA)
+            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №4 - ПРАВИЛЬНО!!!" & vbCrLf
         Else
-            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №4 - НЕПРАВИЛЬНО!!! Ваш ответ: " & ArrayTaskForm.AnswerBox.Text & " ПРАВИЛЬНО: " & ArrayTaskForm.sum & Chr(&HD) & Chr(&HA)
+            SummaryLabel.Text = SummaryLabel.Text & "ЗАДАЧА №4 - НЕПРАВИЛЬНО!!! Ваш ответ: " & ArrayTaskForm.AnswerBox.Text & " ПРАВИЛЬНО: " & ArrayTaskForm.sum & vbCrLf
             Solution4Button.Visible = True
         End If
         ' SummaryLabel auto-sizes to its text, so the form is sized to fit it, or the exit picture
