@@ -25,7 +25,7 @@ Partial Class MainForm
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MainForm))
         Me.AnswerBox = New System.Windows.Forms.TextBox
         Me.Button1 = New System.Windows.Forms.Button
-        Me.ResultLabel = New System.Windows.Forms.Label
+        Me.TaskLabel = New System.Windows.Forms.Label
         Me.SuspendLayout()
         '
         'AnswerBox
@@ -48,17 +48,17 @@ Partial Class MainForm
         Me.Button1.Text = "ОТВЕТ:"
         Me.Button1.UseVisualStyleBackColor = True
         '
-        'ResultLabel
+        'TaskLabel
         '
-        Me.ResultLabel.AutoSize = True
-        Me.ResultLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.ResultLabel.Font = New System.Drawing.Font("Bookman Old Style", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
-        Me.ResultLabel.ForeColor = System.Drawing.Color.MidnightBlue
-        Me.ResultLabel.Location = New System.Drawing.Point(12, 9)
-        Me.ResultLabel.Name = "ResultLabel"
-        Me.ResultLabel.Size = New System.Drawing.Size(81, 24)
-        Me.ResultLabel.TabIndex = 1
-        Me.ResultLabel.Text = "Label1"
+        Me.TaskLabel.AutoSize = True
+        Me.TaskLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.TaskLabel.Font = New System.Drawing.Font("Bookman Old Style", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
+        Me.TaskLabel.ForeColor = System.Drawing.Color.MidnightBlue
+        Me.TaskLabel.Location = New System.Drawing.Point(12, 9)
+        Me.TaskLabel.Name = "TaskLabel"
+        Me.TaskLabel.Size = New System.Drawing.Size(81, 24)
+        Me.TaskLabel.TabIndex = 1
+        Me.TaskLabel.Text = "Label1"
         '
         'MainForm
         '
@@ -68,7 +68,7 @@ Partial Class MainForm
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(687, 324)
         Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.ResultLabel)
+        Me.Controls.Add(Me.TaskLabel)
         Me.Controls.Add(Me.AnswerBox)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
@@ -82,5 +82,5 @@ Partial Class MainForm
     End Sub
     Friend WithEvents AnswerBox As System.Windows.Forms.TextBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents ResultLabel As System.Windows.Forms.Label
+    Friend WithEvents TaskLabel As System.Windows.Forms.Label
 End Class

@@ -9,7 +9,7 @@ Public Class MainForm
     Public Description, NumbersList, Notes, MoreNotes, Separator, Formula As String
 
     Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ResultLabel.Text = ""
+        TaskLabel.Text = ""
         Description = "Задан целочисленный массив с нумерацией элементов A[1,20]:" & vbCrLf
         For i As Int32 = 1 To 76
             Separator = Separator & "="
@@ -32,16 +32,16 @@ Public Class MainForm
         Next
         Description = Description & NumbersList & vbCrLf
         Description = Description & Separator & vbCrLf
-        ResultLabel.Text = ResultLabel.Text & Description
+        TaskLabel.Text = TaskLabel.Text & Description
         For i As Int32 = 1 To 20
             ' * binds tighter than Mod, so this matches the displayed rule; e.g. 7 * 23 = 161, so
             ' B = 1.
             ScaledNumbers(i) = Multiplier * Numbers(i) Mod 10
         Next
-        ResultLabel.Text = ResultLabel.Text & "Массив B задаётся по следующему правилу:" & vbCrLf
-        ResultLabel.Text = ResultLabel.Text & "For i := 1 To 20 do" & vbCrLf
-        ResultLabel.Text = ResultLabel.Text & "B[i] := (" & Multiplier & " * A[i]) Mod 10;" & vbCrLf & vbCrLf
-        ResultLabel.Text = ResultLabel.Text & "Чему будет равно значение переменной X в результате выполнения действия???" & vbCrLf
+        TaskLabel.Text = TaskLabel.Text & "Массив B задаётся по следующему правилу:" & vbCrLf
+        TaskLabel.Text = TaskLabel.Text & "For i := 1 To 20 do" & vbCrLf
+        TaskLabel.Text = TaskLabel.Text & "B[i] := (" & Multiplier & " * A[i]) Mod 10;" & vbCrLf & vbCrLf
+        TaskLabel.Text = TaskLabel.Text & "Чему будет равно значение переменной X в результате выполнения действия???" & vbCrLf
         ' An even first and second index take this branch even when the third index is odd.
         If FirstIndex Mod 2 = 0 And SecondIndex Mod 2 = 0 Then
             Answer = ScaledNumbers(FirstIndex) * ScaledNumbers(SecondIndex) - ScaledNumbers(ThirdIndex)
@@ -53,8 +53,8 @@ Public Class MainForm
             Answer = ScaledNumbers(FirstIndex) * ScaledNumbers(SecondIndex) - ScaledNumbers(FirstIndex) * ScaledNumbers(ThirdIndex)
             Formula = "X := B[" & FirstIndex & "] * B[" & SecondIndex & "] - B[" & FirstIndex & "] * B[" & ThirdIndex & "];"
         End If
-        ResultLabel.Text = ResultLabel.Text & Formula & vbCrLf
-        Me.Width = ResultLabel.Width + 50
+        TaskLabel.Text = TaskLabel.Text & Formula & vbCrLf
+        Me.Width = TaskLabel.Width + 50
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

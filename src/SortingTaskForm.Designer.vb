@@ -24,7 +24,7 @@ Partial Class SortingTaskForm
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(SortingTaskForm))
         Me.Button1 = New System.Windows.Forms.Button
-        Me.ResultLabel = New System.Windows.Forms.Label
+        Me.TaskLabel = New System.Windows.Forms.Label
         Me.AnswerBox = New System.Windows.Forms.TextBox
         Me.SuspendLayout()
         '
@@ -39,17 +39,17 @@ Partial Class SortingTaskForm
         Me.Button1.Text = "ОТВЕТ:"
         Me.Button1.UseVisualStyleBackColor = True
         '
-        'ResultLabel
+        'TaskLabel
         '
-        Me.ResultLabel.AutoSize = True
-        Me.ResultLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.ResultLabel.Font = New System.Drawing.Font("Bookman Old Style", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
-        Me.ResultLabel.ForeColor = System.Drawing.Color.White
-        Me.ResultLabel.Location = New System.Drawing.Point(12, 9)
-        Me.ResultLabel.Name = "ResultLabel"
-        Me.ResultLabel.Size = New System.Drawing.Size(81, 24)
-        Me.ResultLabel.TabIndex = 4
-        Me.ResultLabel.Text = "Label1"
+        Me.TaskLabel.AutoSize = True
+        Me.TaskLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.TaskLabel.Font = New System.Drawing.Font("Bookman Old Style", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
+        Me.TaskLabel.ForeColor = System.Drawing.Color.White
+        Me.TaskLabel.Location = New System.Drawing.Point(12, 9)
+        Me.TaskLabel.Name = "TaskLabel"
+        Me.TaskLabel.Size = New System.Drawing.Size(81, 24)
+        Me.TaskLabel.TabIndex = 4
+        Me.TaskLabel.Text = "Label1"
         '
         'AnswerBox
         '
@@ -68,7 +68,7 @@ Partial Class SortingTaskForm
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(978, 412)
         Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.ResultLabel)
+        Me.Controls.Add(Me.TaskLabel)
         Me.Controls.Add(Me.AnswerBox)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "SortingTaskForm"
@@ -79,6 +79,6 @@ Partial Class SortingTaskForm
 
     End Sub
     Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents ResultLabel As System.Windows.Forms.Label
+    Friend WithEvents TaskLabel As System.Windows.Forms.Label
     Friend WithEvents AnswerBox As System.Windows.Forms.TextBox
 End Class

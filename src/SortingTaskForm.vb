@@ -11,7 +11,7 @@ Public Class SortingTaskForm
     Public Report, ValuesText, SortedValuesText, NotesText, _separatorLine, ExtraText As String
 
     Private Sub SortingTaskForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ResultLabel.Text = ""
+        TaskLabel.Text = ""
         Report = "Задан целочисленный массив с нумерацией элементов A[1,20]:" + vbCrLf
         For i As Integer = 1 To 76 Step 1
             _separatorLine += "="
@@ -25,7 +25,7 @@ Public Class SortingTaskForm
         Next
         Report += ValuesText + vbCrLf
         Report += _separatorLine + vbCrLf
-        ResultLabel.Text += Report
+        TaskLabel.Text += Report
         SwapCount = 0
         ' The printed condition is the opposite of the order of the first pair, so i = 2 never
         ' swaps and SwapCount stays within 0..18.
@@ -54,19 +54,19 @@ Public Class SortingTaskForm
                 End If
             Next
         End If
-        ResultLabel.Text += "Определите значение переменной C после выполнения " + vbCrLf + "следующего фрагмента программы:" + vbCrLf
-        ResultLabel.Text += "c := 0;" + vbCrLf
-        ResultLabel.Text += "for i := 2 to 20 do" + vbCrLf
-        ResultLabel.Text += ValuesText + vbCrLf
-        ResultLabel.Text += "c := c + 1;" + vbCrLf
-        ResultLabel.Text += "t := A[i];" + vbCrLf
-        ResultLabel.Text += "A[i] := A[i-1];" + vbCrLf
-        ResultLabel.Text += "A[i-1] := t" + vbCrLf
-        ResultLabel.Text += "end;" + vbCrLf
+        TaskLabel.Text += "Определите значение переменной C после выполнения " + vbCrLf + "следующего фрагмента программы:" + vbCrLf
+        TaskLabel.Text += "c := 0;" + vbCrLf
+        TaskLabel.Text += "for i := 2 to 20 do" + vbCrLf
+        TaskLabel.Text += ValuesText + vbCrLf
+        TaskLabel.Text += "c := c + 1;" + vbCrLf
+        TaskLabel.Text += "t := A[i];" + vbCrLf
+        TaskLabel.Text += "A[i] := A[i-1];" + vbCrLf
+        TaskLabel.Text += "A[i-1] := t" + vbCrLf
+        TaskLabel.Text += "end;" + vbCrLf
         For i As Integer = 1 To 20 Step 1
             SortedValuesText += SortedValues(i).ToString + "| "
         Next
-        Width = ResultLabel.Width + 50
+        Width = TaskLabel.Width + 50
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

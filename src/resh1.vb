@@ -1,7 +1,7 @@
 Public Class resh1
     Dim s As String
     Private Sub resh1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        HeaderLabel.Text = MainForm.ResultLabel.Text
+        HeaderLabel.Text = MainForm.TaskLabel.Text
         ' The result block sits 20 px below the auto-sized header, whose height follows the task
         ' text.
         ResultLabel.Location = New Point(12, HeaderLabel.Height + 20)

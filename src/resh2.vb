@@ -1,7 +1,7 @@
 Public Class resh2
     Dim s, s1 As String
     Private Sub resh2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        HeaderLabel.Text = SortingTaskForm.ResultLabel.Text
+        HeaderLabel.Text = SortingTaskForm.TaskLabel.Text
         Me.ResultLabel.Location = New Point(12, HeaderLabel.Height + 20)
         ' The wording follows the condition that SortingTaskForm_Load prints: Values(1) <= Values(2),
         ' equal values included, gives "больше", otherwise "меньше".

@@ -205,7 +205,7 @@ Public Class FormsTests
                 Assert.Equal(b(i1) * b(i2) - b(i1) * b(i3), f.Answer)
                 seen.Add(3)
             End If
-            Assert.Contains(f.Formula, f.ResultLabel.Text)
+            Assert.Contains(f.Formula, f.TaskLabel.Text)
         End While
     End Sub
 
@@ -226,7 +226,7 @@ Public Class FormsTests
                     Dim t = a(i) : a(i) = a(i - 1) : a(i - 1) = t
                 End If
             Next
-            Assert.Contains(If(ascending, "if A[i-1] < A[i] then begin", "if A[i-1] > A[i] then begin"), f.ResultLabel.Text)
+            Assert.Contains(If(ascending, "if A[i-1] < A[i] then begin", "if A[i-1] > A[i] then begin"), f.TaskLabel.Text)
             Assert.Equal(count, f.SwapCount)
             Assert.Equal(String.Join("| ", a.Skip(1)) & "| ", f.SortedValuesText)
             Forms.resh2.Show()
