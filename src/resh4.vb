@@ -13,13 +13,13 @@ Public Class resh4
         ' above is set.
         SolutionLabel.Location = New Point(12, TitleLabel.Height + 20)
         SolutionLabel.Text = "Решение:" + vbCrLf
-        ' Exactly one of the four blocks runs: parity splits ArrayTaskForm._dimension, and 15 is odd, so an even ArrayTaskForm._dimension
+        ' Exactly one of the four blocks runs: parity splits the size, and 15 is odd, so an even size
         ' is never equal to it.
         If ArrayTaskForm._dimension Mod 2 <> 0 And ArrayTaskForm._dimension <= 15 Then
             SolutionLabel.Text &= "Всего элементов = " & ArrayTaskForm._dimension * ArrayTaskForm._dimension & vbCrLf
             SolutionLabel.Text &= "Элементы главной диагонали = " & ArrayTaskForm._cellValue & " Их всего = " & ArrayTaskForm._dimension & vbCrLf
             SolutionLabel.Text &= "Остальные элементы = " & -ArrayTaskForm._cellValue & " Их всего = " & ArrayTaskForm._dimension * ArrayTaskForm._dimension - ArrayTaskForm._dimension & vbCrLf
-            ' For ArrayTaskForm._dimension = 3 and ArrayTaskForm._cellValue = 2: (9 - 3) * (-2) + 3 * 2 = -6.
+            ' For a size of 3 and a cell value of 2: (9 - 3) * (-2) + 3 * 2 = -6.
             Dim s = (ArrayTaskForm._dimension * ArrayTaskForm._dimension - ArrayTaskForm._dimension) * (-ArrayTaskForm._cellValue) + ArrayTaskForm._dimension * ArrayTaskForm._cellValue
             SolutionLabel.Text &= ArrayTaskForm._dimension * ArrayTaskForm._dimension - ArrayTaskForm._dimension & "*" & -ArrayTaskForm._cellValue & " + " & ArrayTaskForm._dimension & "*" & ArrayTaskForm._cellValue & " = " & s & vbCrLf
         End If
